@@ -33,14 +33,12 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildDoctypeLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf)
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf)
         End Function
 
         <DebuggerNonUserCode()>
         Private Function BuildHtmlOpenLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf)
-            Return literal
+            Return New LiteralControl(vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf)
         End Function
 
         <DebuggerNonUserCode()>
@@ -54,17 +52,15 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildScriptsLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "<script type=""text/javascript"" src=""/App_JScript/jquery-1.12.4.min.js""></script>" & vbCrLf &
                 "<script type=""text/javascript"" src=""/App_JScript/cs_library-8680.min.js""></script>" & vbCrLf &
                 "    ")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
         Private Function BuildTitle() As HtmlTitle
-            Dim title As New HtmlTitle()
-            Return title
+            Return New HtmlTitle()
         End Function
 
         <DebuggerNonUserCode()>
@@ -77,7 +73,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildStyleLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "    <style type=""text/css"">" & vbCrLf &
                 "        html,body,form " & vbCrLf &
                 "        { " & vbCrLf &
@@ -139,7 +135,6 @@ Namespace ASP
                 "            text-align: center;" & vbCrLf &
                 "        }" & vbCrLf &
                 "    </style>" & vbCrLf)
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
@@ -167,13 +162,12 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildBodyOpenLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "<body>" & vbCrLf)
-            Return literal
+            Return New LiteralControl(vbCrLf & "<body>" & vbCrLf)
         End Function
 
         <DebuggerNonUserCode()>
         Private Function BuildCloseScriptLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "<script type=""text/javascript"">" & vbCrLf &
                 "    " & vbCrLf &
                 "    function GetRadWindow() {" & vbCrLf &
@@ -188,7 +182,6 @@ Namespace ASP
                 "    }" & vbCrLf &
                 "    </script>" & vbCrLf &
                 "    ")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
@@ -204,14 +197,12 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildAfterCodeBlockLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "    ")
         End Function
 
         <DebuggerNonUserCode()>
         Private Function BuildFormStartLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "    ")
         End Function
 
         <DebuggerNonUserCode()>
@@ -225,20 +216,18 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildOuterContainerLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "    " & vbCrLf &
                 "<div id=""outerPageContainer"" class=""outerPageContainer"" style=""overflow: auto !important;"">" & vbCrLf &
                 "        ")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
         Private Function BuildTitleStartLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "        <div id=""innerPageContainer"" class=""innerPageContainer"">" & vbCrLf &
                 "     <div id=""paddingContainer"" class=""paddingContainer"">" & vbCrLf &
                 "         <div class=""title"">")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
@@ -254,11 +243,10 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildTitleEndLiteral() As LiteralControl
-            Dim literal As New LiteralControl("&nbsp;Maintenance Mode</div> " & vbCrLf &
+            Return New LiteralControl("&nbsp;Maintenance Mode</div> " & vbCrLf &
                 "    <div class=""line"" style=""width: 200px;""></div>  " & vbCrLf &
                 "        <br />" & vbCrLf &
                 "         ")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
@@ -272,7 +260,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildMessageLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf &
+            Return New LiteralControl(vbCrLf &
                 "         <br /><br />" & vbCrLf &
                 "         Please save any open work, and log out of Passwordstate." & vbCrLf &
                 "        " & vbCrLf &
@@ -281,7 +269,6 @@ Namespace ASP
                 "        " & vbCrLf &
                 "    <div id=""popupFooter"" class=""popupFooter"">" & vbCrLf &
                 "        ")
-            Return literal
         End Function
 
         <DebuggerNonUserCode()>
@@ -299,8 +286,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildFooterEndLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "    </div> " & vbCrLf & vbCrLf & "            ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "    </div> " & vbCrLf & vbCrLf & "            ")
         End Function
 
         <DebuggerNonUserCode()>
@@ -342,8 +328,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildPanelEndLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "        </div>" & vbCrLf & "    ")
-            Return literal
+            Return New LiteralControl(vbCrLf & "        </div>" & vbCrLf & "    ")
         End Function
 
         <DebuggerNonUserCode()>
@@ -371,8 +356,7 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function BuildBodyEndLiteral() As LiteralControl
-            Dim literal As New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>")
-            Return literal
+            Return New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>")
         End Function
 
         <DebuggerNonUserCode()>
