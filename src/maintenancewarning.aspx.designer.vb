@@ -303,10 +303,8 @@ Namespace ASP
             Dim closeButton As LinkButton
             Dim footerEnd As LiteralControl
             Dim parser As IParserAccessor
-            Dim size As New Unit(100.0R, UnitType.Percentage)
-            panel.Width = size
-            size = New Unit(100.0R, UnitType.Percentage)
-            panel.Height = size
+            panel.Width = New Unit(100, UnitType.Percentage)
+            panel.Height = New Unit(100, UnitType.Percentage)
             panel.CssClass = "mainPanel"
             titleStart = BuildTitleStartLiteral()
             parser = panel
